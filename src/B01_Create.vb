@@ -1,0 +1,31 @@
+Module B01_Create
+
+    ' Window position and size first, then Set01..Set23, in the order ReadSettings reads them.
+    ' 360,240 is the position Form1_Move itself falls back to; 780x558 is Form1's MinimumSize.
+    ' A SetNN of "0" is read as unchecked, as the Desktop folder or as no format.
+    Public Sub CreateSettings()
+
+        Form1.settingsxml0 = IO.Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\" & Form1.CompanyFolder & "\" & Form1.AppFolder & "\" & "settings.xml")
+
+        ' A file that is already there keeps its values.
+        If IO.File.Exists(Form1.settingsxml0) Then Exit Sub
+
+        Dim writer As New Xml.XmlTextWriter(Form1.settingsxml0, System.Text.Encoding.UTF8)
+        writer.Formatting = Xml.Formatting.Indented
+        writer.WriteStartDocument()
+        writer.WriteStartElement("Data")
+        writer.WriteElementString("WinLeft", "360")
+        writer.WriteElementString("WinTop", "240")
+        writer.WriteElementString("WinWidth", "780")
+        writer.WriteElementString("WinHeight", "558")
+        For X10 As Integer = 1 To 23
+            writer.WriteElementString("Set" & Format(X10, "00"), "0")
+        Next
+        writer.WriteEndElement()
+        writer.WriteEndDocument()
+        writer.Close()
+
+    End Sub
+
+
+End Module
