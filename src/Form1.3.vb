@@ -336,7 +336,7 @@ Partial Public Class Form1
             ' For example, "abcdef" with a count of 2 and replacement "Z" gives Left("abcdef", 4)
             ' & "Z" = "abcdZ". Lines of the cut length or shorter keep their previous result.
             If X20.Length > X10 Then
-                ListView1.Items(X30).SubItems(1).Text = Strings.Left(X20, Len(X20) - X10) & CType(ReplBoxF1, TextBox).Text
+                ListView1.Items(X30).SubItems(1).Text = Strings.Left(X20, Len(X20) - X10) & CType(ReplBoxF2, TextBox).Text
             End If
         Next
     End Sub
