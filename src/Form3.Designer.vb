@@ -210,6 +210,7 @@ Partial Class Form3
         '
         'RichTextBox1
         '
+        Me.RichTextBox1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.RichTextBox1.Location = New System.Drawing.Point(66, 72)
         Me.RichTextBox1.Name = "RichTextBox1"
         Me.RichTextBox1.Size = New System.Drawing.Size(100, 96)
@@ -218,6 +219,7 @@ Partial Class Form3
         '
         'TextBox1
         '
+        Me.TextBox1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.TextBox1.Location = New System.Drawing.Point(66, 174)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(100, 20)
