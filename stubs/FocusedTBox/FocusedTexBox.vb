@@ -1,7 +1,5 @@
-''' <summary>
-''' Stand-in for the FocusedTBox control library, which can't be had here: a TextBox with only the
-''' members that Form1's designer sets.
-''' </summary>
+' Stand-in for the FocusedTBox control library, which can't be had here: a TextBox with only the
+' members that Form1's designer sets.
 Namespace FocusedTBox
 
     Public Class FocusedTexBox
