@@ -236,15 +236,16 @@ Partial Public Class Form1
         If SFDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim X100 As String = SFDialog1.FileName
             ' The comparison is case-sensitive and only checks the last three characters. Both
-            ' branches write the same plain lines, so the extension changes only the file name.
+            ' branches write the same lines; this one writes them as rich text, which Open reads
+            ' back through LoadFile.
             If Strings.Right(X100, 3) = "rtf" Then
-                Using lWriter As New StreamWriter(X100)
+                Using lWriter As New RichTextBox
                     For X101 = 0 To ListView1.Items.Count - 1
                         ' Rows with an empty result are written as empty lines, so the output has
                         ' exactly one line per source line.
-                        lWriter.WriteLine(ListView1.Items(X101).SubItems(1).Text)
+                        lWriter.AppendText(ListView1.Items(X101).SubItems(1).Text & vbLf)
                     Next
-                    lWriter.Close()
+                    lWriter.SaveFile(X100)
                     ToolStripStatusLabel1.Visible = True
                     ' SavedT1 hides the saved label again on its first tick.
                     SavedT1.Enabled = True
@@ -286,9 +287,9 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ExecuteButton1a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton1a.Click
-        ' The box text is converted to Integer here, so text that is not a number raises an
-        ' exception in this handler.
-        Dim X10 As Integer = CType(LenBoxF1, TextBox).Text
+        ' Text that is not a whole number (the box takes pasted text) changes nothing.
+        Dim X10 As Integer
+        If Not Integer.TryParse(CType(LenBoxF1, TextBox).Text, X10) Then Exit Sub
         Dim XX10 As String = CType(ReplBoxF1, TextBox).Text
         Dim X20 As String
         For X30 = 0 To ListView1.Items.Count - 1
@@ -328,7 +329,8 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ExecuteButton2a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton2a.Click
-        Dim X10 As Integer = CType(LenBoxF2, TextBox).Text
+        Dim X10 As Integer
+        If Not Integer.TryParse(CType(LenBoxF2, TextBox).Text, X10) Then Exit Sub
         Dim XX10 As String = CType(ReplBoxF1, TextBox).Text
         Dim X20 As String
         For X30 = 0 To ListView1.Items.Count - 1
@@ -365,8 +367,12 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ExecuteButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton3.Click
-        Dim X10 As Integer = CType(StartBox3, TextBox).Text
-        Dim X20 As Integer = CType(LenBoxF3, TextBox).Text
+        Dim X10 As Integer
+        Dim X20 As Integer
+        ' Mid takes a start of 1 or more and a length of 0 or more; other values, or text that is
+        ' not a whole number, change nothing.
+        If Not Integer.TryParse(CType(StartBox3, TextBox).Text, X10) Or Not Integer.TryParse(CType(LenBoxF3, TextBox).Text, X20) Then Exit Sub
+        If X10 < 1 Or X20 < 0 Then Exit Sub
         Dim XX10 As String = CType(ReplBoxF1, TextBox).Text
         Dim X100 As String
         For X30 = 0 To ListView1.Items.Count - 1

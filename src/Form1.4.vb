@@ -236,11 +236,11 @@ Partial Public Class Form1
             ' The ElseIf chain acts on the first focused box only. When no listed box has focus,
             ' every branch is skipped and the items are disabled.
             If LenBoxF1.Focused Then
-                ' Undo is enabled from the box being non-empty and its table existing, not from
-                ' TextPossition. Stopping below index 0 is left to the guard in UndoZn.
-                If LenBoxF1.Text <> "" Then
-                    ' Count on a table that was never allocated throws. That happens before the
-                    ' box's first recorded edit, and the Catch below then disables undo.
+                ' Undo is enabled while the box has a step to go back to, the same test as the
+                ' guard in UndoZn, so a box that was emptied can be undone too.
+                If TextPossitionZ1 <> 0 Then
+                    ' Count on a table that was never allocated throws, and the Catch below then
+                    ' disables undo.
                     Dim untsz1 As Integer = UndoTableZ1.Count
                     If untsz1 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -249,7 +249,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf ReplBoxF1.Focused Then
-                If ReplBoxF1.Text <> "" Then
+                If TextPossitionZ2 <> 0 Then
                     Dim untsz2 As Integer = UndoTableZ2.Count
                     If untsz2 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -258,7 +258,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf AddBoxF1.Focused Then
-                If AddBoxF1.Text <> "" Then
+                If TextPossitionZ3 <> 0 Then
                     Dim untsz3 As Integer = UndoTableZ3.Count
                     If untsz3 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -267,7 +267,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf LenBoxF2.Focused Then
-                If LenBoxF2.Text <> "" Then
+                If TextPossitionZ4 <> 0 Then
                     Dim untsz4 As Integer = UndoTableZ4.Count
                     If untsz4 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -276,7 +276,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf ReplBoxF2.Focused Then
-                If ReplBoxF2.Text <> "" Then
+                If TextPossitionZ5 <> 0 Then
                     Dim untsz5 As Integer = UndoTableZ5.Count
                     If untsz5 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -285,7 +285,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf AddBoxF2.Focused Then
-                If AddBoxF2.Text <> "" Then
+                If TextPossitionZ6 <> 0 Then
                     Dim untsz6 As Integer = UndoTableZ6.Count
                     If untsz6 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -294,7 +294,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf StartBox3.Focused Then
-                If StartBox3.Text <> "" Then
+                If TextPossitionZ7 <> 0 Then
                     Dim untsz7 As Integer = UndoTableZ7.Count
                     If untsz7 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
@@ -303,7 +303,7 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf LenBoxF3.Focused Then
-                If LenBoxF3.Text <> "" Then
+                If TextPossitionZ8 <> 0 Then
                     Dim untsz8 As Integer = UndoTableZ8.Count
                     If untsz8 >= 1 Then
                         UndoToolStripMenuItem.Enabled = True

@@ -7,7 +7,13 @@ Public Class EditTests
                 Form.TabControl1.SelectedTab = Form.TabPage2
                 Form.ReplBoxF2.Text = "x"
                 Form.AddBoxF2.Select()
-                For Each typed In {"", "a", "ab", "abc"}
+            End Sub)
+        ' Back to the start of the history that other tests may have left in the box.
+        While UndoRedo()(0)
+            Run(Sub() Form.UndoToolStripMenuItem.PerformClick())
+        End While
+        Run(Sub()
+                For Each typed In {"a", "ab", "abc"}
                     Form.AddBoxF2.Text = typed
                 Next
             End Sub)
@@ -26,6 +32,12 @@ Public Class EditTests
         Run(Sub() Form.RedoToolStripMenuItem.PerformClick())
         Assert.Equal("abc", Run(Function() Form.AddBoxF2.Text))
         Assert.Equal({True, True, False, False}, UndoRedo())
+
+        ' Emptying the box is undone too.
+        Run(Sub() Form.AddBoxF2.Text = "")
+        Assert.Equal({True, True, False, False}, UndoRedo())
+        Run(Sub() Form.UndoToolStripMenuItem.PerformClick())
+        Assert.Equal("abc", Run(Function() Form.AddBoxF2.Text))
     End Sub
 
     <Fact>

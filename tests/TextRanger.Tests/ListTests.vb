@@ -49,6 +49,9 @@ Public Class ListTests
                                    Form.ReplBoxF1.Text = "Y"
                                End Sub, Form.ExecuteButton1a)
         Assert.Equal({"Ycdef", "Zb", "Yc"}, Column(1))
+        ' A length that is not a number (pasted into the box) changes nothing.
+        Execute(Form.TabPage1, Sub() Form.LenBoxF1.Text = "x", Form.ExecuteButton1a)
+        Assert.Equal({"Ycdef", "Zb", "Yc"}, Column(1))
     End Sub
 
     <Fact>
@@ -87,6 +90,8 @@ Public Class ListTests
                                    Form.ReplBoxF2.Text = "Z"
                                End Sub, Form.ExecuteButton2a)
         Assert.Equal({"abcdZ", "aX", "aZ"}, Column(1))
+        Execute(Form.TabPage2, Sub() Form.LenBoxF2.Text = "x", Form.ExecuteButton2a)
+        Assert.Equal({"abcdZ", "aX", "aZ"}, Column(1))
     End Sub
 
     <Fact>
@@ -123,6 +128,11 @@ Public Class ListTests
                                    Form.LenBoxF3.Text = "3"
                                End Sub, Form.ExecuteButton3)
         Assert.Equal({"bcd", "a", "bcd"}, Column(1))
+        ' Mid starts at 1: a start of 0, or one that is not a number, changes nothing.
+        For Each first In {"0", "x"}
+            Execute(Form.TabPage3, Sub() Form.StartBox3.Text = first, Form.ExecuteButton3)
+            Assert.Equal({"bcd", "a", "bcd"}, Column(1))
+        Next
     End Sub
 
     <Fact>
@@ -163,8 +173,13 @@ Public Class ListTests
                       ChooseFile(d, IO.Path.Combine(folder, name), "Save")
                   End Sub)
             Assert.Equal("saved", shown)
-            Assert.Equal({"cd", "", ""}, IO.File.ReadAllLines(IO.Path.Combine(folder, name)))
         Next
+        Assert.Equal({"cd", "", ""}, IO.File.ReadAllLines(IO.Path.Combine(folder, "out.txt")))
+        ' The rich text file is rich text, and Open reads the rows back from it (Mono's reader adds
+        ' empty rows after them).
+        Assert.StartsWith("{\rtf", IO.File.ReadAllText(IO.Path.Combine(folder, "out.rtf")))
+        OpenFile(IO.Path.Combine(folder, "out.rtf"))
+        Assert.Equal({"cd", "", ""}, Column(0).Take(3))
         Assert.True(Run(Function() Form.ToolStripStatusLabel1.Visible))
         Thread.Sleep(5500)
         Assert.False(Run(Function() Form.ToolStripStatusLabel1.Visible))
