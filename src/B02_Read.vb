@@ -15,7 +15,7 @@ Module B02_Read
 
             ' settingsxml0 is passed to XmlTextReader as a path or URL. A missing or malformed
             ' file throws on Read, not here, and that lands in the Catch.
-            Dim reader As New XmlTextReader(Form1.settingsxml0)
+            Using reader As New XmlTextReader(Form1.settingsxml0)
             ' With no resolver, DTDs and external entities named in the file are not fetched.
             reader.XmlResolver = Nothing
 
@@ -37,38 +37,38 @@ Module B02_Read
                         If reader.Name = "WinHeight" Then : set0d = CInt(reader.ReadInnerXml) : End If
 
                         'search history
-                        If reader.Name = "Set01" Then : set001 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
+                        If reader.Name = "Set01" Then : set001 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
                         ' ReadInnerXml returns raw markup with entity escapes left in. Each entry
                         ' is decoded by hand, so "a &lt;b&gt;" becomes "a <b>". Only these five
                         ' escapes are handled, and numeric ones such as &#38; stay as written.
-                        If reader.Name = "Set02" Then : set002 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set03" Then : set003 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set04" Then : set004 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set05" Then : set005 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set06" Then : set006 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set07" Then : set007 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set08" Then : set008 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set09" Then : set009 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set10" Then : set010 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set11" Then : set011 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set12" Then : set012 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set13" Then : set013 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set14" Then : set014 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set15" Then : set015 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set16" Then : set016 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set17" Then : set017 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set18" Then : set018 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set19" Then : set019 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set20" Then : set020 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set21" Then : set021 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set22" Then : set022 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
-                        If reader.Name = "Set23" Then : set023 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'") : End If
+                        If reader.Name = "Set02" Then : set002 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set03" Then : set003 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set04" Then : set004 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set05" Then : set005 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set06" Then : set006 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set07" Then : set007 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set08" Then : set008 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set09" Then : set009 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set10" Then : set010 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set11" Then : set011 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set12" Then : set012 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set13" Then : set013 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set14" Then : set014 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set15" Then : set015 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set16" Then : set016 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set17" Then : set017 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set18" Then : set018 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set19" Then : set019 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set20" Then : set020 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set21" Then : set021 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set22" Then : set022 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
+                        If reader.Name = "Set23" Then : set023 = Replace(Replace(Replace(Replace(Replace(reader.ReadInnerXml, "&lt;", "<"), "&gt;", ">"), "&quot;", Chr(34)), "&apos;", "'"), "&amp;", "&") : End If
 
                 End Select
 
             Loop
 
-            reader.Close()
+            End Using
 
         Catch ex As Exception
 

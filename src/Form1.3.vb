@@ -31,9 +31,9 @@ Partial Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If TypeOf Me.ActiveControl Is TextBox Then
-            ' A selection must be longer than one character to enable Copy and Cut. Each command
+            ' A selection of one character or more enables Copy and Cut. Each command
             ' exists twice, as the plain item and the "1" item, and both are kept in step.
-            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, TextBox).SelectionLength >= 1 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 ' Cut is offered only where the text box can be edited.
@@ -71,11 +71,11 @@ Partial Public Class Form1
                 SelectAllToolStripMenuItem1.Enabled = False
             End If
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
-            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength >= 1 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
-                CutToolStripMenuItem.Enabled = True
-                CutToolStripMenuItem1.Enabled = True
+                CutToolStripMenuItem.Enabled = Not CType(Me.ActiveControl, RichTextBox).ReadOnly
+                CutToolStripMenuItem1.Enabled = Not CType(Me.ActiveControl, RichTextBox).ReadOnly
             Else
                 CopyToolStripMenuItem.Enabled = False
                 CopyToolStripMenuItem1.Enabled = False

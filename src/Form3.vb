@@ -130,13 +130,12 @@ Public Class Form3
     Private Sub Timer0_Tick(sender As System.Object, e As System.EventArgs) Handles Timer0.Tick
 
         If TypeOf Me.ActiveControl Is TextBox Then
-            ' Copy and Cut need a selection longer than one character.
-            If DirectCast(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            ' Copy and Cut need a selection.
+            If DirectCast(Me.ActiveControl, TextBox).SelectionLength >= 1 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
 
-                ' Cut also needs an editable box. The RichTextBox branch does not check ReadOnly
-                ' for Cut.
+                ' Cut also needs an editable box, here and in the RichTextBox branch.
                 If DirectCast(Me.ActiveControl, TextBox).ReadOnly = False Then
                     CutToolStripMenuItem.Enabled = True
                     CutToolStripMenuItem1.Enabled = True
@@ -180,12 +179,12 @@ Public Class Form3
 
         If TypeOf Me.ActiveControl Is RichTextBox Then
 
-            If DirectCast(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If DirectCast(Me.ActiveControl, RichTextBox).SelectionLength >= 1 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
 
-                CutToolStripMenuItem.Enabled = True
-                CutToolStripMenuItem1.Enabled = True
+                CutToolStripMenuItem.Enabled = Not DirectCast(Me.ActiveControl, RichTextBox).ReadOnly
+                CutToolStripMenuItem1.Enabled = Not DirectCast(Me.ActiveControl, RichTextBox).ReadOnly
 
             Else
                 CopyToolStripMenuItem.Enabled = False

@@ -336,7 +336,7 @@ Public Class Preferences1
     ''' </summary>
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         If TypeOf Me.ActiveControl Is TextBox Then
-            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, TextBox).SelectionLength >= 1 Then
                 Me.CopyToolStripMenuItem.Enabled = True
                 Me.CopyToolStripMenuItem1.Enabled = True
                 ' The path boxes are read-only, so Cut and Paste stay disabled there while Copy
@@ -375,11 +375,11 @@ Public Class Preferences1
             End If
 
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
-            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength >= 1 Then
                 Me.CopyToolStripMenuItem.Enabled = True
                 Me.CopyToolStripMenuItem1.Enabled = True
-                Me.CutToolStripMenuItem.Enabled = True
-                Me.CutToolStripMenuItem1.Enabled = True
+                Me.CutToolStripMenuItem.Enabled = Not CType(Me.ActiveControl, RichTextBox).ReadOnly
+                Me.CutToolStripMenuItem1.Enabled = Not CType(Me.ActiveControl, RichTextBox).ReadOnly
             Else
                 Me.CopyToolStripMenuItem.Enabled = False
                 Me.CopyToolStripMenuItem1.Enabled = False

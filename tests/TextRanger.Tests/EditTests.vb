@@ -47,7 +47,7 @@ Public Class EditTests
                 Form.TabControl1.SelectedTab = Form.TabPage1
                 Form.AddBoxF1.Select()
                 Form.AddBoxF1.Text = "hello"
-                Form.AddBoxF1.Select(0, 1)
+                Form.AddBoxF1.Select(0, 0)
             End Sub)
         Assert.Equal({False, False, True}, CopyCutSelectAll())
         Run(Sub() Form.SelectAllToolStripMenuItem.PerformClick())
