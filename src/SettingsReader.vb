@@ -1,6 +1,6 @@
 Imports System.Xml
 
-Module B02_Read
+Module SettingsReader
 
     Public set0a, set0b, set0c, set0d As String 'window size and position
 

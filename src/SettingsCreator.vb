@@ -1,4 +1,4 @@
-Module B01_Create
+Module SettingsCreator
 
     ' Window position and size first, then Set01..Set23, in the order ReadSettings reads them.
     ' 360,240 is the position Form1_Move itself falls back to; 780x558 is Form1's MinimumSize.
