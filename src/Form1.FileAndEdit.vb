@@ -188,7 +188,7 @@ Partial Public Class Form1
         If (openFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK) Then
             Try
                 fPath = openFileDialog1.FileName
-                CType(FileBox1, TextBox).Text = fPath
+                FileBox1.Text = fPath
                 ' The name without its extension becomes the default file name in Save As.
                 fName = xGetFName2(fPath)
                 ' The list and the hidden box are cleared before reading, so a failed load leaves
@@ -270,7 +270,7 @@ Partial Public Class Form1
         Dim X10 As Integer
         Dim X20 As Integer
         If ListView1.Items.Count >= 1 Then X10 = 1 Else X10 = 0
-        If Len(CType(LenBoxF1, TextBox).Text) >= 1 Then X20 = 1 Else X20 = 0
+        If Len(LenBoxF1.Text) >= 1 Then X20 = 1 Else X20 = 0
         ' X10 and X20 are each 0 or 1, so And works here as a logical test. Both a loaded list and
         ' a cut length are needed.
         X10 = X10 And X20
@@ -280,7 +280,7 @@ Partial Public Class Form1
             ExecuteButton1a.Enabled = False
         End If
         ' Adding a prefix needs only the text. With an empty list the loop runs zero times.
-        If Len(CType(AddBoxF1, TextBox).Text) >= 1 Then
+        If Len(AddBoxF1.Text) >= 1 Then
             ExecuteButton1b.Enabled = True
         Else
             ExecuteButton1b.Enabled = False
@@ -289,8 +289,8 @@ Partial Public Class Form1
     Private Sub ExecuteButton1a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton1a.Click
         ' Text that is not a whole number (the box takes pasted text) changes nothing.
         Dim X10 As Integer
-        If Not Integer.TryParse(CType(LenBoxF1, TextBox).Text, X10) Then Exit Sub
-        Dim XX10 As String = CType(ReplBoxF1, TextBox).Text
+        If Not Integer.TryParse(LenBoxF1.Text, X10) Then Exit Sub
+        Dim XX10 As String = ReplBoxF1.Text
         Dim X20 As String
         For X30 = 0 To ListView1.Items.Count - 1
             X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
@@ -298,7 +298,7 @@ Partial Public Class Form1
             ' of 2 and replacement "Z" gives "Z" & Right("abcdef", 4) = "Zcdef". Lines of 2
             ' characters or fewer keep their previous result.
             If X20.Length > X10 Then
-                ListView1.Items(X30).SubItems(1).Text = CType(ReplBoxF1, TextBox).Text & Strings.Right(X20, Len(X20) - X10)
+                ListView1.Items(X30).SubItems(1).Text = ReplBoxF1.Text & Strings.Right(X20, Len(X20) - X10)
             End If
         Next
     End Sub
@@ -308,21 +308,21 @@ Partial Public Class Form1
             X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
             ' The prefix is always added to the original text in the first column, so repeated
             ' runs replace the result rather than building on it.
-            ListView1.Items(X30).SubItems(1).Text = CType(AddBoxF1, TextBox).Text & X20
+            ListView1.Items(X30).SubItems(1).Text = AddBoxF1.Text & X20
         Next
     End Sub
     Private Sub ValidR1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValidR1.Tick
         Dim X10 As Integer
         Dim X20 As Integer
         If ListView1.Items.Count >= 1 Then X10 = 1 Else X10 = 0
-        If Len(CType(LenBoxF2, TextBox).Text) >= 1 Then X20 = 1 Else X20 = 0
+        If Len(LenBoxF2.Text) >= 1 Then X20 = 1 Else X20 = 0
         X10 = X10 And X20
         If X10 = 1 Then
             ExecuteButton2a.Enabled = True
         Else
             ExecuteButton2a.Enabled = False
         End If
-        If Len(CType(AddBoxF2, TextBox).Text) >= 1 Then
+        If Len(AddBoxF2.Text) >= 1 Then
             ExecuteButton2b.Enabled = True
         Else
             ExecuteButton2b.Enabled = False
@@ -330,15 +330,15 @@ Partial Public Class Form1
     End Sub
     Private Sub ExecuteButton2a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton2a.Click
         Dim X10 As Integer
-        If Not Integer.TryParse(CType(LenBoxF2, TextBox).Text, X10) Then Exit Sub
-        Dim XX10 As String = CType(ReplBoxF1, TextBox).Text
+        If Not Integer.TryParse(LenBoxF2.Text, X10) Then Exit Sub
+        Dim XX10 As String = ReplBoxF1.Text
         Dim X20 As String
         For X30 = 0 To ListView1.Items.Count - 1
             X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
             ' For example, "abcdef" with a count of 2 and replacement "Z" gives Left("abcdef", 4)
             ' & "Z" = "abcdZ". Lines of the cut length or shorter keep their previous result.
             If X20.Length > X10 Then
-                ListView1.Items(X30).SubItems(1).Text = Strings.Left(X20, Len(X20) - X10) & CType(ReplBoxF2, TextBox).Text
+                ListView1.Items(X30).SubItems(1).Text = Strings.Left(X20, Len(X20) - X10) & ReplBoxF2.Text
             End If
         Next
     End Sub
@@ -348,7 +348,7 @@ Partial Public Class Form1
             X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
             ' The suffix is always added to the original text, so it does not combine with an
             ' earlier prefix or cut.
-            ListView1.Items(X30).SubItems(1).Text = X20 & CType(AddBoxF2, TextBox).Text
+            ListView1.Items(X30).SubItems(1).Text = X20 & AddBoxF2.Text
         Next
     End Sub
     Private Sub ValidG1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValidG1.Tick
@@ -356,8 +356,8 @@ Partial Public Class Form1
         Dim X20 As Integer
         Dim X30 As Integer
         If ListView1.Items.Count >= 1 Then X10 = 1 Else X10 = 0
-        If Len(CType(StartBox3, TextBox).Text) >= 1 Then X20 = 1 Else X20 = 0
-        If Len(CType(LenBoxF3, TextBox).Text) >= 1 Then X30 = 1 Else X30 = 0
+        If Len(StartBox3.Text) >= 1 Then X20 = 1 Else X20 = 0
+        If Len(LenBoxF3.Text) >= 1 Then X30 = 1 Else X30 = 0
         ' All three must be 1, so the substring needs a loaded list, a start and a length.
         X10 = X10 And X20 And X30
         If X10 = 1 Then
@@ -371,9 +371,9 @@ Partial Public Class Form1
         Dim X20 As Integer
         ' Mid takes a start of 1 or more and a length of 0 or more; other values, or text that is
         ' not a whole number, change nothing.
-        If Not Integer.TryParse(CType(StartBox3, TextBox).Text, X10) Or Not Integer.TryParse(CType(LenBoxF3, TextBox).Text, X20) Then Exit Sub
+        If Not Integer.TryParse(StartBox3.Text, X10) Or Not Integer.TryParse(LenBoxF3.Text, X20) Then Exit Sub
         If X10 < 1 Or X20 < 0 Then Exit Sub
-        Dim XX10 As String = CType(ReplBoxF1, TextBox).Text
+        Dim XX10 As String = ReplBoxF1.Text
         Dim X100 As String
         For X30 = 0 To ListView1.Items.Count - 1
             X100 = ListView1.Items(X30).SubItems(0).Text 'Original text
@@ -395,10 +395,10 @@ Partial Public Class Form1
             TextchangeFlagZ1 = True
             TextPossitionZ1 -= 1
             ' Text is restored before the selection because assigning Text resets the selection.
-            CType(LenBoxF1, TextBox).Text = UndoTableZ1(TextPossitionZ1).uTextZ1
-            CType(LenBoxF1, TextBoxBase).SelectionStart = UndoTableZ1(TextPossitionZ1).uSelstartZ1
-            CType(LenBoxF1, TextBoxBase).SelectionLength = UndoTableZ1(TextPossitionZ1).uSellengthZ1
-            CType(LenBoxF1, TextBoxBase).ScrollToCaret()
+            LenBoxF1.Text = UndoTableZ1(TextPossitionZ1).uTextZ1
+            LenBoxF1.SelectionStart = UndoTableZ1(TextPossitionZ1).uSelstartZ1
+            LenBoxF1.SelectionLength = UndoTableZ1(TextPossitionZ1).uSellengthZ1
+            LenBoxF1.ScrollToCaret()
         End If
     End Sub
     Private Sub RedoZ1()
@@ -407,10 +407,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ1 = True
             TextPossitionZ1 += 1
-            CType(LenBoxF1, TextBox).Text = UndoTableZ1(TextPossitionZ1).uTextZ1
-            CType(LenBoxF1, TextBoxBase).SelectionStart = UndoTableZ1(TextPossitionZ1).uSelstartZ1
-            CType(LenBoxF1, TextBoxBase).SelectionLength = UndoTableZ1(TextPossitionZ1).uSellengthZ1
-            CType(LenBoxF1, TextBoxBase).ScrollToCaret()
+            LenBoxF1.Text = UndoTableZ1(TextPossitionZ1).uTextZ1
+            LenBoxF1.SelectionStart = UndoTableZ1(TextPossitionZ1).uSelstartZ1
+            LenBoxF1.SelectionLength = UndoTableZ1(TextPossitionZ1).uSellengthZ1
+            LenBoxF1.ScrollToCaret()
         End If
     End Sub
     Private Sub LenBoxF1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LenBoxF1.TextChanged
@@ -420,9 +420,9 @@ Partial Public Class Form1
             ' discarded. UndoPossitionZ1 then marks the new end and redo stops there.
             ReDim Preserve UndoTableZ1(TextPossitionZ1)
             UndoPossitionZ1 = TextPossitionZ1
-            UndoTableZ1(TextPossitionZ1).uSellengthZ1 = CType(LenBoxF1, TextBoxBase).SelectionLength
-            UndoTableZ1(TextPossitionZ1).uSelstartZ1 = CType(LenBoxF1, TextBoxBase).SelectionStart
-            UndoTableZ1(TextPossitionZ1).uTextZ1 = CType(LenBoxF1, TextBox).Text
+            UndoTableZ1(TextPossitionZ1).uSellengthZ1 = LenBoxF1.SelectionLength
+            UndoTableZ1(TextPossitionZ1).uSelstartZ1 = LenBoxF1.SelectionStart
+            UndoTableZ1(TextPossitionZ1).uTextZ1 = LenBoxF1.Text
         Else
             TextchangeFlagZ1 = False
         End If
@@ -433,10 +433,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ2 = True
             TextPossitionZ2 -= 1
-            CType(ReplBoxF1, TextBox).Text = UndoTableZ2(TextPossitionZ2).uTextZ2
-            CType(ReplBoxF1, TextBoxBase).SelectionStart = UndoTableZ2(TextPossitionZ2).uSelstartZ2
-            CType(ReplBoxF1, TextBoxBase).SelectionLength = UndoTableZ2(TextPossitionZ2).uSellengthZ2
-            CType(ReplBoxF1, TextBoxBase).ScrollToCaret()
+            ReplBoxF1.Text = UndoTableZ2(TextPossitionZ2).uTextZ2
+            ReplBoxF1.SelectionStart = UndoTableZ2(TextPossitionZ2).uSelstartZ2
+            ReplBoxF1.SelectionLength = UndoTableZ2(TextPossitionZ2).uSellengthZ2
+            ReplBoxF1.ScrollToCaret()
         End If
     End Sub
     Private Sub RedoZ2()
@@ -444,10 +444,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ2 = True
             TextPossitionZ2 += 1
-            CType(ReplBoxF1, TextBox).Text = UndoTableZ2(TextPossitionZ2).uTextZ2
-            CType(ReplBoxF1, TextBoxBase).SelectionStart = UndoTableZ2(TextPossitionZ2).uSelstartZ2
-            CType(ReplBoxF1, TextBoxBase).SelectionLength = UndoTableZ2(TextPossitionZ2).uSellengthZ2
-            CType(ReplBoxF1, TextBoxBase).ScrollToCaret()
+            ReplBoxF1.Text = UndoTableZ2(TextPossitionZ2).uTextZ2
+            ReplBoxF1.SelectionStart = UndoTableZ2(TextPossitionZ2).uSelstartZ2
+            ReplBoxF1.SelectionLength = UndoTableZ2(TextPossitionZ2).uSellengthZ2
+            ReplBoxF1.ScrollToCaret()
         End If
     End Sub
     Private Sub ReplBoxF1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReplBoxF1.TextChanged
@@ -455,9 +455,9 @@ Partial Public Class Form1
             TextPossitionZ2 += 1
             ReDim Preserve UndoTableZ2(TextPossitionZ2)
             UndoPossitionZ2 = TextPossitionZ2
-            UndoTableZ2(TextPossitionZ2).uSellengthZ2 = CType(ReplBoxF1, TextBoxBase).SelectionLength
-            UndoTableZ2(TextPossitionZ2).uSelstartZ2 = CType(ReplBoxF1, TextBoxBase).SelectionStart
-            UndoTableZ2(TextPossitionZ2).uTextZ2 = CType(ReplBoxF1, TextBox).Text
+            UndoTableZ2(TextPossitionZ2).uSellengthZ2 = ReplBoxF1.SelectionLength
+            UndoTableZ2(TextPossitionZ2).uSelstartZ2 = ReplBoxF1.SelectionStart
+            UndoTableZ2(TextPossitionZ2).uTextZ2 = ReplBoxF1.Text
         Else
             TextchangeFlagZ2 = False
         End If
@@ -468,10 +468,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ3 = True
             TextPossitionZ3 -= 1
-            CType(AddBoxF1, TextBox).Text = UndoTableZ3(TextPossitionZ3).uTextZ3
-            CType(AddBoxF1, TextBoxBase).SelectionStart = UndoTableZ3(TextPossitionZ3).uSelstartZ3
-            CType(AddBoxF1, TextBoxBase).SelectionLength = UndoTableZ3(TextPossitionZ3).uSellengthZ3
-            CType(AddBoxF1, TextBoxBase).ScrollToCaret()
+            AddBoxF1.Text = UndoTableZ3(TextPossitionZ3).uTextZ3
+            AddBoxF1.SelectionStart = UndoTableZ3(TextPossitionZ3).uSelstartZ3
+            AddBoxF1.SelectionLength = UndoTableZ3(TextPossitionZ3).uSellengthZ3
+            AddBoxF1.ScrollToCaret()
         End If
     End Sub
     Private Sub RedoZ3()
@@ -479,10 +479,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ3 = True
             TextPossitionZ3 += 1
-            CType(AddBoxF1, TextBox).Text = UndoTableZ3(TextPossitionZ3).uTextZ3
-            CType(AddBoxF1, TextBoxBase).SelectionStart = UndoTableZ3(TextPossitionZ3).uSelstartZ3
-            CType(AddBoxF1, TextBoxBase).SelectionLength = UndoTableZ3(TextPossitionZ3).uSellengthZ3
-            CType(AddBoxF1, TextBoxBase).ScrollToCaret()
+            AddBoxF1.Text = UndoTableZ3(TextPossitionZ3).uTextZ3
+            AddBoxF1.SelectionStart = UndoTableZ3(TextPossitionZ3).uSelstartZ3
+            AddBoxF1.SelectionLength = UndoTableZ3(TextPossitionZ3).uSellengthZ3
+            AddBoxF1.ScrollToCaret()
         End If
     End Sub
     Private Sub AddBoxF1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddBoxF1.TextChanged
@@ -490,9 +490,9 @@ Partial Public Class Form1
             TextPossitionZ3 += 1
             ReDim Preserve UndoTableZ3(TextPossitionZ3)
             UndoPossitionZ3 = TextPossitionZ3
-            UndoTableZ3(TextPossitionZ3).uSellengthZ3 = CType(AddBoxF1, TextBoxBase).SelectionLength
-            UndoTableZ3(TextPossitionZ3).uSelstartZ3 = CType(AddBoxF1, TextBoxBase).SelectionStart
-            UndoTableZ3(TextPossitionZ3).uTextZ3 = CType(AddBoxF1, TextBox).Text
+            UndoTableZ3(TextPossitionZ3).uSellengthZ3 = AddBoxF1.SelectionLength
+            UndoTableZ3(TextPossitionZ3).uSelstartZ3 = AddBoxF1.SelectionStart
+            UndoTableZ3(TextPossitionZ3).uTextZ3 = AddBoxF1.Text
         Else
             TextchangeFlagZ3 = False
         End If
@@ -503,10 +503,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ4 = True
             TextPossitionZ4 -= 1
-            CType(LenBoxF2, TextBox).Text = UndoTableZ4(TextPossitionZ4).uTextZ4
-            CType(LenBoxF2, TextBoxBase).SelectionStart = UndoTableZ4(TextPossitionZ4).uSelstartZ4
-            CType(LenBoxF2, TextBoxBase).SelectionLength = UndoTableZ4(TextPossitionZ4).uSellengthZ4
-            CType(LenBoxF2, TextBoxBase).ScrollToCaret()
+            LenBoxF2.Text = UndoTableZ4(TextPossitionZ4).uTextZ4
+            LenBoxF2.SelectionStart = UndoTableZ4(TextPossitionZ4).uSelstartZ4
+            LenBoxF2.SelectionLength = UndoTableZ4(TextPossitionZ4).uSellengthZ4
+            LenBoxF2.ScrollToCaret()
         End If
     End Sub
     Private Sub RedoZ4()
@@ -514,10 +514,10 @@ Partial Public Class Form1
         Else
             TextchangeFlagZ4 = True
             TextPossitionZ4 += 1
-            CType(LenBoxF2, TextBox).Text = UndoTableZ4(TextPossitionZ4).uTextZ4
-            CType(LenBoxF2, TextBoxBase).SelectionStart = UndoTableZ4(TextPossitionZ4).uSelstartZ4
-            CType(LenBoxF2, TextBoxBase).SelectionLength = UndoTableZ4(TextPossitionZ4).uSellengthZ4
-            CType(LenBoxF2, TextBoxBase).ScrollToCaret()
+            LenBoxF2.Text = UndoTableZ4(TextPossitionZ4).uTextZ4
+            LenBoxF2.SelectionStart = UndoTableZ4(TextPossitionZ4).uSelstartZ4
+            LenBoxF2.SelectionLength = UndoTableZ4(TextPossitionZ4).uSellengthZ4
+            LenBoxF2.ScrollToCaret()
         End If
     End Sub
 

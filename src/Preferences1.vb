@@ -268,7 +268,7 @@ Public Class Preferences1
         ' sleeps 5 ms on the UI thread, and Refresh repaints because no messages are pumped inside
         ' the loop.
         For i As Integer = 100 To 10 Step -10
-            Me.Opacity = CDbl(i) / 100
+            Me.Opacity = i / 100
             Me.Refresh()
             System.Threading.Thread.Sleep(5)
         Next
