@@ -164,12 +164,10 @@ Partial Public Class Form1
     End Sub
     Function xGetFName1(ByVal f As String) As String
         ' Keeps the extension; xGetFName2 drops it.
-        Dim y As String = IO.Path.GetFileName(f)
-        Return y
+        Return IO.Path.GetFileName(f)
     End Function
     Function xGetFName2(ByVal f As String) As String
-        Dim y As String = IO.Path.GetFileNameWithoutExtension(f)
-        Return y
+        Return IO.Path.GetFileNameWithoutExtension(f)
     End Function
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
         Dim X10 As String
@@ -290,7 +288,6 @@ Partial Public Class Form1
         ' Text that is not a whole number (the box takes pasted text) changes nothing.
         Dim X10 As Integer
         If Not Integer.TryParse(LenBoxF1.Text, X10) Then Exit Sub
-        Dim XX10 As String = ReplBoxF1.Text
         Dim X20 As String
         For X30 = 0 To ListView1.Items.Count - 1
             X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
@@ -331,7 +328,6 @@ Partial Public Class Form1
     Private Sub ExecuteButton2a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton2a.Click
         Dim X10 As Integer
         If Not Integer.TryParse(LenBoxF2.Text, X10) Then Exit Sub
-        Dim XX10 As String = ReplBoxF1.Text
         Dim X20 As String
         For X30 = 0 To ListView1.Items.Count - 1
             X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
@@ -373,7 +369,6 @@ Partial Public Class Form1
         ' not a whole number, change nothing.
         If Not Integer.TryParse(StartBox3.Text, X10) Or Not Integer.TryParse(LenBoxF3.Text, X20) Then Exit Sub
         If X10 < 1 Or X20 < 0 Then Exit Sub
-        Dim XX10 As String = ReplBoxF1.Text
         Dim X100 As String
         For X30 = 0 To ListView1.Items.Count - 1
             X100 = ListView1.Items(X30).SubItems(0).Text 'Original text

@@ -91,16 +91,14 @@ Partial Public Class Form1
     ''' WinHeight node is missing, the resulting exception is swallowed by the general Catch.
     ''' </summary>
     Private Sub Form1_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
-        Dim path As String
-        path = settingsxml0
         Dim doc As Xml.XmlDocument = New Xml.XmlDocument()
         Try
-            doc.Load(path)
+            doc.Load(settingsxml0)
             Dim winwidth As Xml.XmlNode = doc.SelectSingleNode("Data/WinWidth")
             Dim winheight As Xml.XmlNode = doc.SelectSingleNode("Data/WinHeight")
             winwidth.InnerText = Me.Width
             winheight.InnerText = Me.Height
-            doc.Save(path)
+            doc.Save(settingsxml0)
         Catch ex As IO.FileNotFoundException
             MsgBox("Application has encountered an error in reading its file")
         Catch ex As Exception
@@ -112,11 +110,9 @@ Partial Public Class Form1
     ''' position off the allowed area is stored as 360,240, but the window itself is not moved.
     ''' </summary>
     Private Sub Form1_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        Dim path As String
-        path = settingsxml0
         Dim doc As Xml.XmlDocument = New Xml.XmlDocument()
         Try
-            doc.Load(path)
+            doc.Load(settingsxml0)
             Dim winleft As Xml.XmlNode = doc.SelectSingleNode("Data/WinLeft")
             Dim wintop As Xml.XmlNode = doc.SelectSingleNode("Data/WinTop")
             If Me.Left < 0 Or Me.Top < 0 Then
@@ -129,7 +125,7 @@ Partial Public Class Form1
                 winleft.InnerText = Me.Left
                 wintop.InnerText = Me.Top
             End If
-            doc.Save(path)
+            doc.Save(settingsxml0)
         Catch ex As IO.FileNotFoundException
             MsgBox("Application has encountered an error in reading its file")
         Catch ex As Exception
@@ -200,12 +196,10 @@ Partial Public Class Form1
     End Sub
     Private Sub PreferencesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreferencesToolStripMenuItem.Click
         Try
-            Dim path As String
-            path = settingsxml0
             ' The settings file is loaded only to confirm it can be read. If it cannot, the dialog
             ' is not shown and a message appears instead.
             Dim doc As Xml.XmlDocument = New Xml.XmlDocument()
-            doc.Load(path)
+            doc.Load(settingsxml0)
             Preferences1.Show()
             ' An empty saved position centers the dialog horizontally over this form. For example,
             ' a 1000-wide form and a 400-wide dialog give Me.Left + 300.
@@ -239,22 +233,18 @@ Partial Public Class Form1
         ' RichTextBox and TextBox are separate classes, so at most one branch runs. Any other
         ' active control is ignored.
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim TextBox1 As RichTextBox = Me.ActiveControl
-            TextBox1.Cut()
+            CType(Me.ActiveControl, RichTextBox).Cut()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim TextBox1 As TextBox = Me.ActiveControl
-            TextBox1.Cut()
+            CType(Me.ActiveControl, TextBox).Cut()
         End If
     End Sub
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         If TypeOf Me.ActiveControl Is RichTextBox Then
-            Dim TextBox1 As RichTextBox = Me.ActiveControl
-            TextBox1.Copy()
+            CType(Me.ActiveControl, RichTextBox).Copy()
         End If
         If TypeOf Me.ActiveControl Is TextBox Then
-            Dim TextBox1 As TextBox = Me.ActiveControl
-            TextBox1.Copy()
+            CType(Me.ActiveControl, TextBox).Copy()
         End If
     End Sub
 End Class

@@ -7,13 +7,7 @@ Public Class Form3
     Private Sub Form3_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         QuitToolStripMenuItem.Enabled = False
 
-        Dim Font As String = ""
-        If Font = "" Then
-            ' Font is set empty just above, so the title comes from Form1.AppTitle.
-            Me.Text = Form1.AppTitle
-        Else
-            Me.Text = Font
-        End If
+        Me.Text = Form1.AppTitle
 
 
         ' Form1 reads "1" while this window is open and "0" once it has closed.

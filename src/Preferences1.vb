@@ -233,9 +233,8 @@ Public Class Preferences1
 
     Private Sub ShowButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowButton1.Click
 
-        Dim fLeaf As String = SystemPath1.Text
         Try
-            System.Diagnostics.Process.Start("explorer.exe", System.IO.Path.GetDirectoryName(fLeaf))
+            System.Diagnostics.Process.Start("explorer.exe", System.IO.Path.GetDirectoryName(SystemPath1.Text))
 
         Catch ex As System.IO.FileNotFoundException
             MsgBox("The system file cannot be found.")
