@@ -116,11 +116,11 @@ Partial Public Class Form1
 
         ' Save As stays enabled only while at least one row has a non-empty result.
         If ListView1.Items.Count >= 1 Then
-            Dim X100 As Integer = 0
-            For X101 As Integer = 0 To ListView1.Items.Count - 1
-                If ListView1.Items.Item(X101).SubItems(1).Text <> "" Then X100 += 1
+            Dim filledRows As Integer = 0
+            For row As Integer = 0 To ListView1.Items.Count - 1
+                If ListView1.Items.Item(row).SubItems(1).Text <> "" Then filledRows += 1
             Next
-            If X100 >= 1 Then
+            If filledRows >= 1 Then
                 SaveAsToolStripMenuItem.Enabled = True
             Else
                 SaveAsToolStripMenuItem.Enabled = False
@@ -170,18 +170,18 @@ Partial Public Class Form1
         Return IO.Path.GetFileNameWithoutExtension(f)
     End Function
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
-        Dim X10 As String
+        Dim openFolder As String
         Dim openFileDialog1 As New OpenFileDialog
         With openFileDialog1
             .Filter = "Text files (rtf, txt)|*.rtf; *.txt"
             .Multiselect = False
         End With
-        Dim FileSel1 As String()
-        X10 = set002
-        If Not IO.Directory.Exists(X10) Then
+        Dim fileLines As String()
+        openFolder = set002
+        If Not IO.Directory.Exists(openFolder) Then
             openFileDialog1.InitialDirectory = set002
         Else
-            openFileDialog1.InitialDirectory = X10
+            openFileDialog1.InitialDirectory = openFolder
         End If
         If (openFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK) Then
             Try
@@ -204,12 +204,12 @@ Partial Public Class Form1
                     ' failure there falls to the general Exception handler.
                     TextBoxR1.LoadFile(fPath)
                 End If
-                ' Lines builds a new array on each access; FileSel1 already holds the same lines.
-                FileSel1 = TextBoxR1.Lines
-                For X70 = 0 To FileSel1.Count - 1
+                ' Lines builds a new array on each access; fileLines already holds the same lines.
+                fileLines = TextBoxR1.Lines
+                For row = 0 To fileLines.Count - 1
                     ' Every row gets an empty second column so SubItems(1) always exists. The
                     ' execute handlers and Save As read and write that column without checking it.
-                    ListView1.Items.Add(TextBoxR1.Lines(X70)).SubItems.Add("")
+                    ListView1.Items.Add(TextBoxR1.Lines(row)).SubItems.Add("")
                 Next
             Catch ex As FileNotFoundException
                 MsgBox(AppTitle & " cannot locate the selected file.")
@@ -222,36 +222,36 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
-        Dim X10 As String
-        X10 = set003
+        Dim saveFolder As String
+        saveFolder = set003
         ' Falls back to the desktop when the stored save folder does not exist.
-        If Not IO.Directory.Exists(X10) Then X10 = IO.Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
+        If Not IO.Directory.Exists(saveFolder) Then saveFolder = IO.Path.GetFullPath(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Dim SFDialog1 As New SaveFileDialog() ' select the 'save as' dialog
         SFDialog1.Filter = "Text file|*.txt|Rich text file|*.rtf"
-        SFDialog1.InitialDirectory = X10
+        SFDialog1.InitialDirectory = saveFolder
         SFDialog1.Title = "Saving a document..."
         SFDialog1.FileName = fName
         If SFDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim X100 As String = SFDialog1.FileName
+            Dim fileName As String = SFDialog1.FileName
             ' The comparison is case-sensitive and only checks the last three characters. Both
             ' branches write the same lines; this one writes them as rich text, which Open reads
             ' back through LoadFile.
-            If Strings.Right(X100, 3) = "rtf" Then
+            If Strings.Right(fileName, 3) = "rtf" Then
                 Using lWriter As New RichTextBox
-                    For X101 = 0 To ListView1.Items.Count - 1
+                    For row = 0 To ListView1.Items.Count - 1
                         ' Rows with an empty result are written as empty lines, so the output has
                         ' exactly one line per source line.
-                        lWriter.AppendText(ListView1.Items(X101).SubItems(1).Text & vbLf)
+                        lWriter.AppendText(ListView1.Items(row).SubItems(1).Text & vbLf)
                     Next
-                    lWriter.SaveFile(X100)
+                    lWriter.SaveFile(fileName)
                     ToolStripStatusLabel1.Visible = True
                     ' SavedT1 hides the saved label again on its first tick.
                     SavedT1.Enabled = True
                 End Using
             Else
-                Using lWriter As New StreamWriter(X100)
-                    For X101 = 0 To ListView1.Items.Count - 1
-                        lWriter.WriteLine(ListView1.Items(X101).SubItems(1).Text)
+                Using lWriter As New StreamWriter(fileName)
+                    For row = 0 To ListView1.Items.Count - 1
+                        lWriter.WriteLine(ListView1.Items(row).SubItems(1).Text)
                     Next
                     lWriter.Close()
                     ToolStripStatusLabel1.Visible = True
@@ -265,14 +265,14 @@ Partial Public Class Form1
         SavedT1.Enabled = False
     End Sub
     Private Sub ValidL1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValidL1.Tick
-        Dim X10 As Integer
-        Dim X20 As Integer
-        If ListView1.Items.Count >= 1 Then X10 = 1 Else X10 = 0
-        If Len(LenBoxF1.Text) >= 1 Then X20 = 1 Else X20 = 0
-        ' X10 and X20 are each 0 or 1, so And works here as a logical test. Both a loaded list and
-        ' a cut length are needed.
-        X10 = X10 And X20
-        If X10 = 1 Then
+        Dim ready As Integer
+        Dim hasLength As Integer
+        If ListView1.Items.Count >= 1 Then ready = 1 Else ready = 0
+        If Len(LenBoxF1.Text) >= 1 Then hasLength = 1 Else hasLength = 0
+        ' ready and hasLength are each 0 or 1, so And works here as a logical test. Both a loaded
+        ' list and a cut length are needed.
+        ready = ready And hasLength
+        If ready = 1 Then
             ExecuteButton1a.Enabled = True
         Else
             ExecuteButton1a.Enabled = False
@@ -286,35 +286,35 @@ Partial Public Class Form1
     End Sub
     Private Sub ExecuteButton1a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton1a.Click
         ' Text that is not a whole number (the box takes pasted text) changes nothing.
-        Dim X10 As Integer
-        If Not Integer.TryParse(LenBoxF1.Text, X10) Then Exit Sub
-        Dim X20 As String
-        For X30 = 0 To ListView1.Items.Count - 1
-            X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
+        Dim cutLength As Integer
+        If Not Integer.TryParse(LenBoxF1.Text, cutLength) Then Exit Sub
+        Dim original As String
+        For row = 0 To ListView1.Items.Count - 1
+            original = ListView1.Items(row).SubItems(0).Text 'Original text
             ' Only lines longer than the cut count are changed. For example, "abcdef" with a count
             ' of 2 and replacement "Z" gives "Z" & Right("abcdef", 4) = "Zcdef". Lines of 2
             ' characters or fewer keep their previous result.
-            If X20.Length > X10 Then
-                ListView1.Items(X30).SubItems(1).Text = ReplBoxF1.Text & Strings.Right(X20, Len(X20) - X10)
+            If original.Length > cutLength Then
+                ListView1.Items(row).SubItems(1).Text = ReplBoxF1.Text & Strings.Right(original, Len(original) - cutLength)
             End If
         Next
     End Sub
     Private Sub ExecuteButton1b_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton1b.Click
-        Dim X20 As String
-        For X30 = 0 To ListView1.Items.Count - 1
-            X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
+        Dim original As String
+        For row = 0 To ListView1.Items.Count - 1
+            original = ListView1.Items(row).SubItems(0).Text 'Original text
             ' The prefix is always added to the original text in the first column, so repeated
             ' runs replace the result rather than building on it.
-            ListView1.Items(X30).SubItems(1).Text = AddBoxF1.Text & X20
+            ListView1.Items(row).SubItems(1).Text = AddBoxF1.Text & original
         Next
     End Sub
     Private Sub ValidR1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValidR1.Tick
-        Dim X10 As Integer
-        Dim X20 As Integer
-        If ListView1.Items.Count >= 1 Then X10 = 1 Else X10 = 0
-        If Len(LenBoxF2.Text) >= 1 Then X20 = 1 Else X20 = 0
-        X10 = X10 And X20
-        If X10 = 1 Then
+        Dim ready As Integer
+        Dim hasLength As Integer
+        If ListView1.Items.Count >= 1 Then ready = 1 Else ready = 0
+        If Len(LenBoxF2.Text) >= 1 Then hasLength = 1 Else hasLength = 0
+        ready = ready And hasLength
+        If ready = 1 Then
             ExecuteButton2a.Enabled = True
         Else
             ExecuteButton2a.Enabled = False
@@ -326,57 +326,57 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ExecuteButton2a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton2a.Click
-        Dim X10 As Integer
-        If Not Integer.TryParse(LenBoxF2.Text, X10) Then Exit Sub
-        Dim X20 As String
-        For X30 = 0 To ListView1.Items.Count - 1
-            X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
+        Dim cutLength As Integer
+        If Not Integer.TryParse(LenBoxF2.Text, cutLength) Then Exit Sub
+        Dim original As String
+        For row = 0 To ListView1.Items.Count - 1
+            original = ListView1.Items(row).SubItems(0).Text 'Original text
             ' For example, "abcdef" with a count of 2 and replacement "Z" gives Left("abcdef", 4)
             ' & "Z" = "abcdZ". Lines of the cut length or shorter keep their previous result.
-            If X20.Length > X10 Then
-                ListView1.Items(X30).SubItems(1).Text = Strings.Left(X20, Len(X20) - X10) & ReplBoxF2.Text
+            If original.Length > cutLength Then
+                ListView1.Items(row).SubItems(1).Text = Strings.Left(original, Len(original) - cutLength) & ReplBoxF2.Text
             End If
         Next
     End Sub
     Private Sub ExecuteButton2b_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton2b.Click
-        Dim X20 As String
-        For X30 = 0 To ListView1.Items.Count - 1
-            X20 = ListView1.Items(X30).SubItems(0).Text 'Original text
+        Dim original As String
+        For row = 0 To ListView1.Items.Count - 1
+            original = ListView1.Items(row).SubItems(0).Text 'Original text
             ' The suffix is always added to the original text, so it does not combine with an
             ' earlier prefix or cut.
-            ListView1.Items(X30).SubItems(1).Text = X20 & AddBoxF2.Text
+            ListView1.Items(row).SubItems(1).Text = original & AddBoxF2.Text
         Next
     End Sub
     Private Sub ValidG1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValidG1.Tick
-        Dim X10 As Integer
-        Dim X20 As Integer
-        Dim X30 As Integer
-        If ListView1.Items.Count >= 1 Then X10 = 1 Else X10 = 0
-        If Len(StartBox3.Text) >= 1 Then X20 = 1 Else X20 = 0
-        If Len(LenBoxF3.Text) >= 1 Then X30 = 1 Else X30 = 0
+        Dim ready As Integer
+        Dim hasStart As Integer
+        Dim hasLength As Integer
+        If ListView1.Items.Count >= 1 Then ready = 1 Else ready = 0
+        If Len(StartBox3.Text) >= 1 Then hasStart = 1 Else hasStart = 0
+        If Len(LenBoxF3.Text) >= 1 Then hasLength = 1 Else hasLength = 0
         ' All three must be 1, so the substring needs a loaded list, a start and a length.
-        X10 = X10 And X20 And X30
-        If X10 = 1 Then
+        ready = ready And hasStart And hasLength
+        If ready = 1 Then
             ExecuteButton3.Enabled = True
         Else
             ExecuteButton3.Enabled = False
         End If
     End Sub
     Private Sub ExecuteButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteButton3.Click
-        Dim X10 As Integer
-        Dim X20 As Integer
+        Dim start As Integer
+        Dim length As Integer
         ' Mid takes a start of 1 or more and a length of 0 or more; other values, or text that is
         ' not a whole number, change nothing.
-        If Not Integer.TryParse(StartBox3.Text, X10) Or Not Integer.TryParse(LenBoxF3.Text, X20) Then Exit Sub
-        If X10 < 1 Or X20 < 0 Then Exit Sub
-        Dim X100 As String
-        For X30 = 0 To ListView1.Items.Count - 1
-            X100 = ListView1.Items(X30).SubItems(0).Text 'Original text
-            ' Mid is 1-based, so a span of X20 characters from X10 ends at X10 + X20 - 1. For
-            ' example, "abcdef" with start 2 and length 3 gives "bcd" and needs a length of at
-            ' least 4. Shorter lines keep whatever result they had before.
-            If X100.Length >= X10 + X20 - 1 Then
-                ListView1.Items(X30).SubItems(1).Text = Mid(X100, X10, X20)
+        If Not Integer.TryParse(StartBox3.Text, start) Or Not Integer.TryParse(LenBoxF3.Text, length) Then Exit Sub
+        If start < 1 Or length < 0 Then Exit Sub
+        Dim original As String
+        For row = 0 To ListView1.Items.Count - 1
+            original = ListView1.Items(row).SubItems(0).Text 'Original text
+            ' Mid is 1-based, so a span of length characters from start ends at start + length - 1.
+            ' For example, "abcdef" with start 2 and length 3 gives "bcd" and needs a line of at
+            ' least 4 characters. Shorter lines keep whatever result they had before.
+            If original.Length >= start + length - 1 Then
+                ListView1.Items(row).SubItems(1).Text = Mid(original, start, length)
             End If
         Next
     End Sub

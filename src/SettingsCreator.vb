@@ -18,8 +18,8 @@ Module SettingsCreator
         writer.WriteElementString("WinTop", "240")
         writer.WriteElementString("WinWidth", "780")
         writer.WriteElementString("WinHeight", "558")
-        For X10 As Integer = 1 To 23
-            writer.WriteElementString("Set" & Format(X10, "00"), "0")
+        For setNumber As Integer = 1 To 23
+            writer.WriteElementString("Set" & Format(setNumber, "00"), "0")
         Next
         writer.WriteEndElement()
         writer.WriteEndDocument()
