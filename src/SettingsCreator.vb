@@ -1,7 +1,7 @@
 Module SettingsCreator
 
     ' Window position and size first, then Set01..Set23, in the order ReadSettings reads them.
-    ' 360,240 is the position Form1_Move itself falls back to; 780x558 is Form1's MinimumSize.
+    ' 360,240 is the position Form1_Move itself falls back to; the size is Form1's MinimumSize.
     ' A SetNN of "0" is read as unchecked, as the Desktop folder or as no format.
     Public Sub CreateSettings()
 
@@ -16,8 +16,8 @@ Module SettingsCreator
         writer.WriteStartElement("Data")
         writer.WriteElementString("WinLeft", "360")
         writer.WriteElementString("WinTop", "240")
-        writer.WriteElementString("WinWidth", "780")
-        writer.WriteElementString("WinHeight", "558")
+        writer.WriteElementString("WinWidth", Form1.MinimumSize.Width)
+        writer.WriteElementString("WinHeight", Form1.MinimumSize.Height)
         For setNumber As Integer = 1 To 23
             writer.WriteElementString("Set" & Format(setNumber, "00"), "0")
         Next
